@@ -15,7 +15,7 @@ Namespace wsImportService
      System.SerializableAttribute(),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
-     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://importservice.example/")>  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://www.wsautovhc.co.uk/")>  _
     Partial Public Class ReturnVHCTO
         
         ''' <summary>
@@ -71,12 +71,12 @@ Namespace wsImportService
      System.SerializableAttribute(),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
-     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://importservice.example/")>  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://www.wsautovhc.co.uk/")>  _
     Partial Public Class DataImportResponse
         
         ''' <summary>
         ''' NewId and Message come back together, and the shown code attaches no meaning to any
-        ''' NewId value. Check against the service before treating 0 as a failure.
+        ''' NewId value.
         ''' </summary>
         Private newIdField As Integer
         
