@@ -8,17 +8,8 @@ Imports System.Windows.Forms
 ''' </summary>
 Public MustInherit Class InteropFormProxyBase
 
-    Private WithEvents mvarFormInstance As Form
+    Protected WithEvents FormInstance As Form
     Private mvarRegistered As Boolean
-
-    Protected Property FormInstance() As Form
-        Get
-            Return mvarFormInstance
-        End Get
-        Set(ByVal value As Form)
-            mvarFormInstance = value
-        End Set
-    End Property
 
     Protected Sub RegisterFormInstance()
         mvarRegistered = True
@@ -28,7 +19,7 @@ Public MustInherit Class InteropFormProxyBase
         mvarRegistered = False
     End Sub
 
-    Private Sub mvarFormInstance_Disposed(ByVal sender As Object, ByVal e As EventArgs) Handles mvarFormInstance.Disposed
-        If mvarRegistered Then mvarFormInstance = Nothing
+    Private Sub FormInstance_Disposed(ByVal sender As Object, ByVal e As EventArgs) Handles FormInstance.Disposed
+        If mvarRegistered Then FormInstance = Nothing
     End Sub
 End Class
