@@ -36,4 +36,24 @@ Public Class ExportTests
     Public Sub ExportDataOfAnOrderWithNoRowReturnsNothing()
         Assert.Null(New alveRo.clsExport("tester", "secret", "101", "INT-1", ConnectionString).ExportData(-1))
     End Sub
+
+    <Fact>
+    Public Sub InitializeLeavesTheProxyListeningToItsForm()
+        Dim objAutoVHC As New ListenedAutoVHC
+        objAutoVHC.Initialize("tester", "secret", "101", "INT-1", ConnectionString)
+        objAutoVHC.DisposeForm()
+        Assert.False(objAutoVHC.HoldsForm)
+    End Sub
+
+    Private Class ListenedAutoVHC
+        Inherits pelvoVia.Interop.AutoVHC
+
+        Public Sub DisposeForm()
+            FormInstance.Dispose()
+        End Sub
+
+        Public Function HoldsForm() As Boolean
+            Return FormInstance IsNot Nothing
+        End Function
+    End Class
 End Class

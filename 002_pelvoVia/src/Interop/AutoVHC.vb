@@ -43,6 +43,8 @@ Public Class AutoVHC
         mvarIntegrationID = integrationid
         mvarSTRConnect = strConnect
 
+        'Register again as a listener for the changing of FormInstance.
+        RegisterFormInstance()
     End Sub
 
     ''' <summary>
