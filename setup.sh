@@ -23,7 +23,7 @@ fi
 mariadb -e "CREATE DATABASE IF NOT EXISTS alvero;
     CREATE USER IF NOT EXISTS 'alvero'@'localhost' IDENTIFIED BY 'alvero';
     GRANT ALL ON alvero.* TO 'alvero'@'localhost';"
-mariadb alvero < 001_alveRo/src/Database/orders.sql
+mariadb alvero < alveRo/Database/orders.sql
 
 dotnet build alveRo.slnx > logs/build.log 2>&1 || { tail -30 logs/build.log; exit 1; }
 
