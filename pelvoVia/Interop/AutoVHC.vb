@@ -52,8 +52,8 @@ Public Class AutoVHC
     ''' orders.
     ''' </summary>
     Public Overridable Sub ExportOrder(ByVal IdOrder As Integer)
-        Dim objExpor As New alveRo.clsExport(mvarUserName, mvarPassword, mvarSiteCode, mvarIntegrationID, mvarSTRConnect)
-        objExpor.ExportData(IdOrder)
+        Dim objExport As New alveRo.clsExport(mvarUserName, mvarPassword, mvarSiteCode, mvarIntegrationID, mvarSTRConnect)
+        objExport.ExportData(IdOrder)
     End Sub
 End Class
 End Namespace
